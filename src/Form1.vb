@@ -1,0 +1,51 @@
+Imports ButtonExtended 'Imports command link button
+Imports Microsoft.Win32 'Imports Microsoft.Win32 to allow us to change the registry
+Public Class Form1
+
+    Private Sub enable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enable.Click
+        ' Creates the Explorer key if it is absent, so that opening it on the next line does not
+        ' return Nothing.
+        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).CreateSubKey("Explorer", RegistryKeyPermissionCheck.ReadWriteSubTree)
+        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).OpenSubKey("Explorer", True).SetValue("NoChangeStartMenu", 1, Microsoft.Win32.RegistryValueKind.DWord)
+        'Above statement creates a new subkey if it doesn't exist already
+        'and then creates a Dwordvalue with the value NoChangeStartMenu and sets the value 1
+        enable.Enabled = False
+        ' Only one button is active at a time, matching the stored value.
+        disable.Enabled = True
+        MsgBox("The change will take effect once you sign out and sign in your pc or restart explorer!", MsgBoxStyle.Information)
+        'Enables the disable button, disables the enable button and displays a message
+    End Sub
+
+    Private Sub disable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles disable.Click
+        ' Relies on the Explorer key made at load. Writing 0 keeps the value instead of deleting
+        ' it.
+        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).OpenSubKey("Explorer", True).SetValue("NoChangeStartMenu", 0, Microsoft.Win32.RegistryValueKind.DWord)
+        'Sets the value 0
+        enable.Enabled = True
+        disable.Enabled = False
+        MsgBox("The change will take effect once you sign out and sign in your pc or restart explorer!", MsgBoxStyle.Information)
+        'Disables the disable button, enables the enable button and displays a message
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Makes sure the Explorer policy key exists so the read below does not get Nothing. These
+        ' keys are opened for writing, so even loading needs the right to change them.
+        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).CreateSubKey("Explorer")
+        ' A missing value reads as 0, so only a stored 1 shows the policy as on.
+        If My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).OpenSubKey("Explorer", True).GetValue("NoChangeStartMenu", 0) = "1" Then
+            enable.Enabled = False
+            disable.Enabled = True
+        Else
+            enable.Enabled = True
+            disable.Enabled = False
+        End If
+    End Sub
+
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+        System.Diagnostics.Process.Start("http://www.maker.example")
+    End Sub
+
+    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
+        System.Diagnostics.Process.Start("http://www.partner.example")
+    End Sub
+End Class
