@@ -5,8 +5,12 @@ Public Class Form1
     Private Sub enable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enable.Click
         ' Creates the Explorer key if it is absent, so that opening it on the next line does not
         ' return Nothing.
-        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).CreateSubKey("Explorer", RegistryKeyPermissionCheck.ReadWriteSubTree)
-        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).OpenSubKey("Explorer", True).SetValue("NoChangeStartMenu", 1, Microsoft.Win32.RegistryValueKind.DWord)
+        Using policies As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies", True)
+            policies.CreateSubKey("Explorer", RegistryKeyPermissionCheck.ReadWriteSubTree).Close()
+            Using explorer As RegistryKey = policies.OpenSubKey("Explorer", True)
+                explorer.SetValue("NoChangeStartMenu", 1, Microsoft.Win32.RegistryValueKind.DWord)
+            End Using
+        End Using
         'Above statement creates a new subkey if it doesn't exist already
         'and then creates a Dwordvalue with the value NoChangeStartMenu and sets the value 1
         enable.Enabled = False
@@ -19,7 +23,9 @@ Public Class Form1
     Private Sub disable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles disable.Click
         ' Relies on the Explorer key made at load. Writing 0 keeps the value instead of deleting
         ' it.
-        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).OpenSubKey("Explorer", True).SetValue("NoChangeStartMenu", 0, Microsoft.Win32.RegistryValueKind.DWord)
+        Using explorer As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
+            explorer.SetValue("NoChangeStartMenu", 0, Microsoft.Win32.RegistryValueKind.DWord)
+        End Using
         'Sets the value 0
         enable.Enabled = True
         disable.Enabled = False
@@ -30,15 +36,19 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Makes sure the Explorer policy key exists so the read below does not get Nothing. These
         ' keys are opened for writing, so even loading needs the right to change them.
-        My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).CreateSubKey("Explorer")
-        ' A missing value reads as 0, so only a stored 1 shows the policy as on.
-        If My.Computer.Registry.LocalMachine.OpenSubKey("Software", True).OpenSubKey("Microsoft", True).OpenSubKey("Windows", True).OpenSubKey("CurrentVersion", True).OpenSubKey("Policies", True).OpenSubKey("Explorer", True).GetValue("NoChangeStartMenu", 0) = "1" Then
-            enable.Enabled = False
-            disable.Enabled = True
-        Else
-            enable.Enabled = True
-            disable.Enabled = False
-        End If
+        Using policies As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies", True)
+            policies.CreateSubKey("Explorer").Close()
+            Using explorer As RegistryKey = policies.OpenSubKey("Explorer", True)
+                ' A missing value reads as 0, so only a stored 1 shows the policy as on.
+                If explorer.GetValue("NoChangeStartMenu", 0) = "1" Then
+                    enable.Enabled = False
+                    disable.Enabled = True
+                Else
+                    enable.Enabled = True
+                    disable.Enabled = False
+                End If
+            End Using
+        End Using
     End Sub
 
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click

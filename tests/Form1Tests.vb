@@ -9,8 +9,9 @@ Public Class Form1Tests
 
     Private Const PoliciesPath As String = "Software\Microsoft\Windows\CurrentVersion\Policies"
 
+    Private Shared ReadOnly store As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
     Shared Sub New()
-        Dim store As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", store)
     End Sub
 
@@ -46,6 +47,11 @@ Public Class Form1Tests
         Return Registry.LocalMachine.OpenSubKey(PoliciesPath & "\Explorer").GetValue("NoChangeStartMenu")
     End Function
 
+    ' What other programs read: Mono saves a key's values to this file when the key is closed.
+    Private Function SavedValues() As String
+        Return File.ReadAllText(Path.Combine(store, "LocalMachine", "software", "microsoft", "windows", "currentversion", "policies", "explorer", "values.xml"))
+    End Function
+
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
@@ -62,11 +68,13 @@ Public Class Form1Tests
         ClickAndCloseMessage("enable")
         Assert.Equal(1, StoredValue())
         Assert.Equal(RegistryValueKind.DWord, Registry.LocalMachine.OpenSubKey(PoliciesPath & "\Explorer").GetValueKind("NoChangeStartMenu"))
+        Assert.Contains(">1<", SavedValues())
         Assert.False(FindButton("enable").Enabled)
         Assert.True(FindButton("disable").Enabled)
 
         ClickAndCloseMessage("disable")
         Assert.Equal(0, StoredValue())
+        Assert.Contains(">0<", SavedValues())
         Assert.True(FindButton("enable").Enabled)
         Assert.False(FindButton("disable").Enabled)
     End Sub
