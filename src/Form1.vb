@@ -3,11 +3,9 @@ Imports Microsoft.Win32 'Imports Microsoft.Win32 to allow us to change the regis
 Public Class Form1
 
     Private Sub enable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enable.Click
-        ' Creates the Explorer key if it is absent, so that opening it on the next line does not
-        ' return Nothing.
+        ' Creates the Explorer key if it is absent, or opens it for writing if it is there.
         Using policies As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies", True)
-            policies.CreateSubKey("Explorer", RegistryKeyPermissionCheck.ReadWriteSubTree).Close()
-            Using explorer As RegistryKey = policies.OpenSubKey("Explorer", True)
+            Using explorer As RegistryKey = policies.CreateSubKey("Explorer", RegistryKeyPermissionCheck.ReadWriteSubTree)
                 explorer.SetValue("NoChangeStartMenu", 1, Microsoft.Win32.RegistryValueKind.DWord)
             End Using
         End Using
@@ -37,8 +35,7 @@ Public Class Form1
         ' Makes sure the Explorer policy key exists so the read below does not get Nothing. These
         ' keys are opened for writing, so even loading needs the right to change them.
         Using policies As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies", True)
-            policies.CreateSubKey("Explorer").Close()
-            Using explorer As RegistryKey = policies.OpenSubKey("Explorer", True)
+            Using explorer As RegistryKey = policies.CreateSubKey("Explorer")
                 ' A missing value reads as 0, so only a stored 1 shows the policy as on.
                 If explorer.GetValue("NoChangeStartMenu", 0) = "1" Then
                     enable.Enabled = False
